@@ -3,9 +3,9 @@ Option Explicit On
 Imports System.Linq
 Imports MySql.Data.MySqlClient
 Imports cspVarSetup.clsVarSetup
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 Imports obsaTro.modPatientInfo
-Imports com.TelriRen.cspModComSpread.modComSpread
+Imports pelnodexModComSpread.modComSpread
 
 Public Class clsPatientInfo
     Public Sub New()
@@ -25,6 +25,9 @@ Public Class clsPatientInfo
     Public Sub pInfoBase(tCon As MySqlConnection, twsRec As SuRec, Optional tUser As userRecord = Nothing, Optional tPath As String = "")
         ' Does nothing when the entry screen is already open.
         If FormActing("frmPatientInfoBase", True) = True Then Exit Sub
+        myCon = tCon
+        WSREC = twsRec
+        If tPath <> "" Then APPPATH = tPath
         kichoTableCreate()
         Dim pib As New frmPatientInfobase
         pib.Show()
@@ -50,6 +53,9 @@ Public Class clsPatientInfo
         Dim Result As Boolean = False
         ' Any open information window is disposed first, so only one is ever shown.
         patientInfoClose()
+        myCon = tCon
+        WSREC = tWSREC
+        If tPath <> "" Then APPPATH = tPath
         kichoTableCreate()
         Dim dt As DataTable = pInfoDataTable(Chart, Ymd)
         ' On a query failure (Nothing) or no rows, no window opens and False is returned.
