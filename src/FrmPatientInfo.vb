@@ -145,7 +145,7 @@ Public Class FrmPatientInfo
                             If Trim(pvFormat) = "" Then
                                 SPR.Cells(LastRow, ColInx + 1).Value = pValue
                             Else
-                                SPR.Cells(LastRow, ColInx + 1).Value = Format(pValue, pvFormat)
+                                SPR.Cells(LastRow, ColInx + 1).Value = Format(If(IsNumeric(pValue), CDbl(pValue), CObj(pValue)), pvFormat)
                             End If
                     End Select
                 End If
