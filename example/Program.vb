@@ -27,7 +27,7 @@ Module Program
         If args.Length >= 3 AndAlso args(0) = "info" Then
             Dim desk As New Rectangle(0, 0, 800, 600)
             If Not pi.patientInformation(con, wsRec, args(1), args(2), desk, Nothing, appPath) Then
-                Console.WriteLine("No patient information is defined.")
+                Console.WriteLine("환자특정정보가 정의되어 있지 않습니다.")
                 Return
             End If
         Else
