@@ -136,13 +136,15 @@ Public Class JobTests
     Public Sub CancelClearsAndReloadsExitCloses()
         OnUi(Sub()
                  Dim f = OpenEntry()
-                 f.cmbType.SelectedValue = "0"
+                 f.cmbType.SelectedValue = "1"
+                 f.cmbAttrType1.SelectedValue = "2"
                  f.txtName.Text = "임시"
                  f.sprAttr1.Sheets(0).Cells(0, 0).Value = "임시항목"
                  Define(6, "0", "새정의", "ltcdrglist")
                  f.btn_mCancel.PerformClick()
 
-                 Assert.Equal({"", "7", "-1"}, {f.txtName.Text, f.txt_Seq.Text, f.cmbType.SelectedIndex.ToString()})
+                 Assert.Equal({"", "7", "-1", "-1"}, {f.txtName.Text, f.txt_Seq.Text, f.cmbType.SelectedIndex.ToString(), f.cmbAttrType1.SelectedIndex.ToString()})
+                 Assert.Null(f.cmbType.SelectedValue)
                  Assert.Null(f.sprAttr1.Sheets(0).Cells(0, 0).Value)
                  Assert.Equal("새정의", f.sprList.Sheets(0).Cells(0, 2).Value)
 

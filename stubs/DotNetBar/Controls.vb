@@ -25,8 +25,33 @@ Namespace DevComponents.DotNetBar.Controls
         Inherits ComboBox
 
         Private _disableInternalDrawing As Boolean
+        Private _keepingNone As Boolean
 
         Public Property Style As eDotNetBarStyle
+
+        ''' <summary>
+        ''' Mono's ComboBox hands SelectedIndex -1 on to its binding, whose position cannot go below 0,
+        ''' and then follows the binding back to item 0. DotNetBar's combo keeps -1 on .NET, so a
+        ''' selection that the binding's position change makes meanwhile is refused here.
+        ''' </summary>
+        Public Overrides Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(value As Integer)
+                If _keepingNone AndAlso value <> -1 Then Return
+                MyBase.SelectedIndex = value
+            End Set
+        End Property
+
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            _keepingNone = (SelectedIndex = -1)
+            Try
+                MyBase.OnSelectedIndexChanged(e)
+            Finally
+                _keepingNone = False
+            End Try
+        End Sub
 
         Public Property DisableInternalDrawing As Boolean
             Get
