@@ -56,7 +56,23 @@ Friend Module TestHost
                      End Sub)
             done.Wait()
         End Using
-        If failure IsNot Nothing Then failure.Throw()
+        Try
+            If failure IsNot Nothing Then failure.Throw()
+        Finally
+            RemoveTestRows()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Removes what the tests add to the host's tables (forms coded T..., charts J... and R...), so that
+    ''' these hold only what stubs/hosttables.sql loads.
+    ''' </summary>
+    Private Sub RemoveTestRows()
+        Exec("DELETE FROM emr.mrform WHERE mrf_code LIKE 'T%'")
+        Exec("DELETE FROM emr.emrchartforms WHERE ecf_chart REGEXP '^[JR]'")
+        Exec("DROP TABLE IF EXISTS emr.emrfT5, emr.emrfT6")
+        Exec("DELETE FROM it WHERE it_chart REGEXP '^[JR]'")
+        Exec("DELETE FROM ltcdrglist WHERE ldl_chart REGEXP '^[JR]'")
     End Sub
 
     Public Function Rec() As SuRec
