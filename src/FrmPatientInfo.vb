@@ -171,7 +171,7 @@ Public Class FrmPatientInfo
             ErrLog2(piiSql, True)
         End Try
 
-        If piiRs.Rows.Count = 0 Then
+        If piiRs Is Nothing OrElse piiRs.Rows.Count = 0 Then
             piiFormatSeek = ""
         Else
             ' Only the first returned row is used. No ORDER BY is given, so overlapping ranges
@@ -203,7 +203,7 @@ Public Class FrmPatientInfo
             ErrLog2(piiSql, True)
         End Try
 
-        If piiRs.Rows.Count = 0 Then
+        If piiRs Is Nothing OrElse piiRs.Rows.Count = 0 Then
             piiTermSeek = ""
         Else
             With piiRs.Rows(0)
@@ -238,7 +238,7 @@ Public Class FrmPatientInfo
             ErrLog2(psSql, True)
         End Try
 
-        If psRs.Rows.Count = 0 Then
+        If psRs Is Nothing OrElse psRs.Rows.Count = 0 Then
             tableValueSeek = ""
         Else
             tableValueSeek = Trim(psRs.Rows(0).Item(0) & "")
@@ -309,7 +309,7 @@ L0:
         ' The root element is named "F" plus the form code. Attr names a child element whose Value
         ' attribute holds the result.
         nList = xmlDoc.SelectNodes("F" & mrfCode)
-        If nList Is Nothing Then
+        If nList Is Nothing OrElse nList.Count = 0 Then
             nList = Nothing
             Return ""
         End If

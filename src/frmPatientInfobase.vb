@@ -739,9 +739,9 @@ Public Class frmPatientInfobase
         If Dir(magPath) <> "" Then
             xmlF.Load(magPath)
             ' Candidate names are the child elements of the node named "F" plus the form code;
-            ' code 12 looks for F12. If the file is not found, the list stays empty.
+            ' code 12 looks for F12. If the file or that node is not found, the list stays empty.
             Dim oNodes As XmlNodeList = xmlF.SelectNodes("F" & Me.cmbForm.SelectedValue)
-            If oNodes Is Nothing Then
+            If oNodes Is Nothing OrElse oNodes.Count = 0 Then
                 oNodes = Nothing
                 Exit Sub
             Else

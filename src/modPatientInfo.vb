@@ -9,9 +9,9 @@ Imports System.Security.Cryptography
 
 Module modPatientInfo
 
-    Private Declare Function SetWindowPos Lib "user32" (ByVal hWnd As Long, ByVal hWndInsertAfter As Long,
-    ByVal X As Long, ByVal Y As Long, ByVal cx As Long,
-    ByVal cy As Long, ByVal wFlags As Long) As Long
+    Private Declare Function SetWindowPos Lib "user32" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr,
+    ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer,
+    ByVal cy As Integer, ByVal wFlags As Integer) As Integer
 
 
     Public Structure pInfoItemsRecord

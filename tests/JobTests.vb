@@ -43,7 +43,7 @@ Public Class JobTests
     <Fact>
     Public Sub AttributeComboListsTableColumnsOrFormElements()
         OnUi(Sub()
-                 Exec("REPLACE INTO emr.mrform VALUES ('T3', '시험서식', 'FORM', '<FT3><AA Value=""""/><BB Value=""""/></FT3>')")
+                 Exec("REPLACE INTO emr.mrform VALUES ('T3', '시험서식', 'FORM', '<FT3><AA Value=""""/><BB Value=""""/></FT3>'), ('T7', '다른서식', 'FORM', '<FX><AA Value=""""/></FX>')")
                  Dim f = OpenEntry()
                  Dim texts = Answering(Sub() Raise(f.cmbAttr1, "OnEnter", EventArgs.Empty))
                  Assert.Equal({"폼(테이블)을 선택하세요.!!"}, texts)
@@ -58,6 +58,10 @@ Public Class JobTests
                  Raise(f.cmbAttr2, "OnEnter", EventArgs.Empty)
                  Assert.Equal({"AA", "BB"}, f.cmbAttr2.Items.Cast(Of String).ToArray())
                  Assert.True(File.Exists(Path.Combine(AppDir, "temp", "FT3.xml")))
+
+                 f.cmbForm.SelectedValue = "T7"
+                 Raise(f.cmbAttr3, "OnEnter", EventArgs.Empty)
+                 Assert.Empty(f.cmbAttr3.Items)
              End Sub)
     End Sub
 
@@ -209,6 +213,16 @@ Public Class JobTests
                  Dim sht = f.sprInfo.Sheets(0)
                  Assert.Equal({"ADL", "13", "상태", "안정"}, {sht.Cells(0, 0).Value, sht.Cells(0, 1).Value, sht.Cells(1, 0).Value, sht.Cells(1, 1).Value})
                  Assert.Equal(New Point(110, 20), f.Location)
+
+                 ' Failed lookups (pinfoitems without pii_attr, a column the table lacks) leave the value plain or blank.
+                 Exec("ALTER TABLE pinfoitems RENAME COLUMN pii_attr TO pii_attrx")
+                 Define(3, "0", "실패", "ltcdrglist", "ldl_adl", "2", "ldl_adl", "3", "ldl_none", "1")
+                 Try
+                     sht = ShowInfo("J10", "20261215").sprInfo.Sheets(0)
+                     Assert.Equal({"실패", "13", "13", Nothing}, {sht.Cells(2, 0).Value, sht.Cells(2, 1).Value, sht.Cells(2, 2).Value, sht.Cells(2, 3).Value})
+                 Finally
+                     Exec("DROP TABLE pinfoitems")
+                 End Try
              End Sub)
     End Sub
 
