@@ -50,7 +50,7 @@ Public Class FrmPatientInfo
     ''' rows.
     ''' </summary>
     Friend Sub pInfoLoad_DataTable(dT As DataTable, Chart As String, Ymd As String)
-        Dim pInfoR As New ModPatientInfo.pInfoRecord
+        Dim pInfoR As New modPatientInfo.pInfoRecord
         Dim Ibymd As String = ""
 
         ' 입원일자 기준이면...
@@ -66,7 +66,7 @@ Public Class FrmPatientInfo
 
 
         For Each DR As DataRow In dT.Rows
-            pInfoR = ModPatientInfo.pInfoReadFromRs(DR)
+            pInfoR = modPatientInfo.pInfoReadFromRs(DR)
 
             spreadAdd(pInfoR, Chart, Ymd, Ibymd)
         Next
@@ -76,7 +76,7 @@ Public Class FrmPatientInfo
     ''' Type "0" reads from a database table and type "1" from the latest chart form. attrType "1"
     ''' shows the raw value, "2" adds a range label and colours, and "3" applies a format.
     ''' </summary>
-    Private Sub spreadAdd(piR As ModPatientInfo.pInfoRecord, Chart As String, Ymd As String, Ibymd As String)
+    Private Sub spreadAdd(piR As modPatientInfo.pInfoRecord, Chart As String, Ymd As String, Ibymd As String)
         Dim LastRow As Integer, ColInx As Long
         Dim pValue As String = ""
         Dim pvFormat As String
@@ -157,7 +157,7 @@ Public Class FrmPatientInfo
         SPR = Nothing
     End Sub
 
-    Private Function piiFormatSeek(piR As ModPatientInfo.pInfoRecord, Inx As Long) As String
+    Private Function piiFormatSeek(piR As modPatientInfo.pInfoRecord, Inx As Long) As String
         Dim piiRs As DataTable = Nothing
         Dim piiSql As String = ""
 
@@ -177,14 +177,14 @@ Public Class FrmPatientInfo
             ' Only the first returned row is used. No ORDER BY is given, so overlapping ranges
             ' have no defined winner.
             With piiRs.Rows(0)
-                piR.piiR(Inx) = ModPatientInfo.pInfoItemsReadFromRs(piiRs.Rows(0))
+                piR.piiR(Inx) = modPatientInfo.pInfoItemsReadFromRs(piiRs.Rows(0))
                 piiFormatSeek = Trim(.Item("pii_format") & "")
             End With
         End If
         piiRs = Nothing
     End Function
 
-    Private Function piiTermSeek(piR As ModPatientInfo.pInfoRecord, Inx As Long, pValue As String) As String
+    Private Function piiTermSeek(piR As modPatientInfo.pInfoRecord, Inx As Long, pValue As String) As String
         Dim piiRs As DataTable = Nothing
         Dim piiSql As String = ""
 
@@ -207,7 +207,7 @@ Public Class FrmPatientInfo
             piiTermSeek = ""
         Else
             With piiRs.Rows(0)
-                piR.piiR(Inx) = ModPatientInfo.pInfoItemsReadFromRs(piiRs.Rows(0))
+                piR.piiR(Inx) = modPatientInfo.pInfoItemsReadFromRs(piiRs.Rows(0))
                 piiTermSeek = Trim(.Item("pii_name") & "")
             End With
         End If

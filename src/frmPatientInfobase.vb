@@ -33,7 +33,7 @@ Public Class frmPatientInfobase
     ''' handlers branch on them. Attribute type keys "1" to "3" are the values pInfoItemsAdd
     ''' branches on.
     ''' </summary>
-    Private Sub ComBobox_Setting()
+    Private Sub ComboBox_Setting()
         Dim dics As New Dictionary(Of String, String)
 
         With Me.cmbType
@@ -385,7 +385,7 @@ Public Class frmPatientInfobase
         End With
         Me.stabMain.SelectedTabIndex = 0
 
-        ComBobox_Setting()
+        ComboBox_Setting()
 
         OpenFlag = False
 
@@ -730,14 +730,14 @@ Public Class frmPatientInfobase
     Private Sub attrComboType1(Index As Integer, mrfCode As String)
         '   항목     콤보 (테이블명입력)
         Dim xmlF As New XmlDocument
-        Dim magPath As String
+        Dim xmlFile As String
 
         ComboAttr()(Index).Items.Clear()
 
-        magPath = modPatientInfo.EMRFormSeek(Me.cmbForm.SelectedValue, Me.rtxtForm)
+        xmlFile = modPatientInfo.EMRFormSeek(Me.cmbForm.SelectedValue, Me.rtxtForm)
 
-        If Dir(magPath) <> "" Then
-            xmlF.Load(magPath)
+        If Dir(xmlFile) <> "" Then
+            xmlF.Load(xmlFile)
             ' Candidate names are the child elements of the node named "F" plus the form code;
             ' code 12 looks for F12. If the file or that node is not found, the list stays empty.
             Dim oNodes As XmlNodeList = xmlF.SelectNodes("F" & Me.cmbForm.SelectedValue)

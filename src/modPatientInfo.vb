@@ -251,7 +251,7 @@ ErrorHandle:
     End Function
 
 
-    Public Function BLOBLoad(ByVal rText As Object, ByVal sField As String, ByRef blobFile As String, Optional ByVal blopType As Integer = 0) As Boolean
+    Public Function BLOBLoad(ByVal rText As Object, ByVal sField As String, ByRef blobFile As String, Optional ByVal blobType As Integer = 0) As Boolean
 
 
         '1. ByVal rText As RichTextBox: BLOB을 Load할 컨트롤 명
@@ -278,7 +278,7 @@ ErrorHandle:
     End Function
 
 
-    Public Function ConvertToRbg(ByVal HexColor As String) As Color
+    Public Function ConvertToRgb(ByVal HexColor As String) As Color
         '색상 : FFFFFF
         '앞 2자리 : R -> 빨강(RED)
         '중간 2자리 : G -> 녹색(GREEN)
