@@ -308,8 +308,6 @@ Public Class frmPatientInfobase
             Dim sht As SheetView = sprObj.Sheets(0)
             Dim ary() As String = {}
 
-            Dim ObjdsColor As Object
-            Dim ObjdfColor As Object
             Dim dsColor As New Color
             Dim dfColor As New Color
 
@@ -332,9 +330,7 @@ Public Class frmPatientInfobase
                             dsColor = System.Drawing.Color.FromArgb(ary(0), ary(1), ary(2))
                         End If
 
-                        ObjdsColor = dsColor
-
-                        sht.Cells(g, sht.Columns("글자색").Index).Value = ObjdsColor
+                        sht.Cells(g, sht.Columns("글자색").Index).Value = dsColor
                     End If
                     If piiR.backColor <> "" Then
                         piiR.foreColor = "&" & piiR.backColor
@@ -345,9 +341,7 @@ Public Class frmPatientInfobase
                             dfColor = System.Drawing.Color.FromArgb(ary(0), ary(1), ary(2))
                         End If
 
-                        ObjdfColor = dfColor
-
-                        sht.Cells(g, sht.Columns("배경색").Index).Value = ObjdfColor
+                        sht.Cells(g, sht.Columns("배경색").Index).Value = dfColor
                     End If
                 Catch ex As Exception
 

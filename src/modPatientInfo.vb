@@ -50,11 +50,9 @@ Module modPatientInfo
 
 
     Public Function FormToTop(ByVal hWnd As Long) As Long
-        Dim ReturnValue As Long
         ' Flag &H1 keeps the current size, so the 1, 1 width and height are ignored; -1 places the
         ' window above all non-topmost windows.
-        ReturnValue = SetWindowPos(hWnd, -1, 0, 0, 1, 1, &H1)
-        FormToTop = ReturnValue
+        FormToTop = SetWindowPos(hWnd, -1, 0, 0, 1, 1, &H1)
     End Function
 
     Public Sub kichoTableCreate()
@@ -266,7 +264,7 @@ ErrorHandle:
 
         With rText
             .Text = ""
-            .Text = CType(sField, String)
+            .Text = sField
             If Trim(.Text) <> "" Then
                 ' sField holds the column's content, which is saved as plain text.
                 .SaveFile(blobFile, RichTextBoxStreamType.PlainText)
